@@ -87,4 +87,20 @@ Public Class Form1Tests
         Assert.True(ClickAndCloseMessage(Form.Button4))
         Assert.Equal(Form.TextBox2.Text & Environment.NewLine, File.ReadAllText(Path.Combine(Folder, "Backup_ChangeBots.bat")))
     End Sub
+
+    <Fact>
+    Public Sub ExecuteRecreatesTheModsAIDefault()
+        Dim Settings As String = Path.Combine(Folder, "AI", "AIDefault.ai")
+        File.WriteAllText(Settings, "old settings" & vbCrLf)
+        Form.TextBox1.Text = Folder
+        Form.TrackBar1.Value = 10
+        Form.TrackBar2.Value = 5
+        Form.Button2.PerformClick()
+        Assert.True(ClickAndCloseMessage(Form.Button5))
+        Dim Lines As String() = File.ReadAllLines(Settings).Select(Function(Line) Line.Trim()).ToArray()
+        Assert.Equal("aiSettings.setNSides 2", Lines.First())
+        Assert.Contains("aiSettings.setMaxNBots 9", Lines)
+        Assert.Contains("aiSettings.setBotSkill 0.05", Lines)
+        Assert.Equal("rem EOF", Lines.Last())
+    End Sub
 End Class
