@@ -1,5 +1,5 @@
 ' Stand-in for Shell running a batch file where Windows' command interpreter is missing (Mono on
-' Linux). It carries out the commands that Form1's scripts use: cd, del and echo TEXT >> FILE.
+' Linux). It carries out the commands that Form1's scripts use: cd (/d), del and echo TEXT >> FILE.
 ' Other lines (blank, rem) are passed over. The current folder starts at the working folder.
 Module BatchShell
 
@@ -8,7 +8,8 @@ Module BatchShell
         For Each Line As String In IO.File.ReadAllLines(PathName)
             If Line.StartsWith("cd ") Then
                 ' Like the interpreter, cd stays where it is when the folder does not exist.
-                Dim Target As String = IO.Path.Combine(Folder, Line.Substring(3).Replace(Chr(34), "").Trim())
+                ' There are no drives here, so /d changes nothing.
+                Dim Target As String = IO.Path.Combine(Folder, Line.Substring(If(Line.StartsWith("cd /d "), 6, 3)).Replace(Chr(34), "").Trim())
                 If IO.Directory.Exists(Target) Then Folder = Target
             ElseIf Line.StartsWith("del ") Then
                 IO.File.Delete(IO.Path.Combine(Folder, Line.Substring(4).Trim()))

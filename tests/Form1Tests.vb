@@ -42,14 +42,14 @@ Public Class Form1Tests
         Form.TextBox1.Text = Folder
         Form.TrackBar1.Value = 10
         Form.Button2.PerformClick()
-        Assert.StartsWith("cd """ & Folder & """" & vbCrLf & "cd AI" & vbCrLf & "del AIDefault.ai" & vbCrLf, Form.TextBox2.Text)
+        Assert.StartsWith("cd /d """ & Folder & """" & vbCrLf & "cd AI" & vbCrLf & "del AIDefault.ai" & vbCrLf, Form.TextBox2.Text)
         Assert.Contains("echo aiSettings.setMaxNBots 9 >> AIDefault.ai" & vbCrLf, Form.TextBox2.Text)
     End Sub
 
     <Fact>
     Public Sub MakeWithNoFolderWorksInTemp()
         Form.Button2.PerformClick()
-        Assert.StartsWith("cd c:\temp" & vbCrLf & "cd AI" & vbCrLf, Form.TextBox2.Text)
+        Assert.StartsWith("cd /d c:\temp" & vbCrLf & "cd AI" & vbCrLf, Form.TextBox2.Text)
     End Sub
 
     <Theory>
