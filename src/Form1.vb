@@ -30,7 +30,7 @@ Public Class Form1
         If BotsSkill = "0.100" Then BotsSkill = "1.0"
         TextBox2.Text = "cd /d " + Chr(34) + TextBox1.Text + Chr(34) + Chr(13) + Chr(10)
         ' With no folder chosen, the script works in c:\temp\AI.
-        If TextBox1.Text = "" Then TextBox2.Text = "cd /d c:\temp" + Chr(13) + Chr(10)
+        If TextBox1.Text = "" Then TextBox2.Text = "cd /d c:\temp" + Chr(13) + Chr(10) + "md AI" + Chr(13) + Chr(10)
         TextBox2.Text = TextBox2.Text + "cd AI" + Chr(13) + Chr(10)
 
         ' Every later line appends with >>, so the old file is removed first and the settings are

@@ -1,6 +1,7 @@
 ' Stand-in for Shell running a batch file where Windows' command interpreter is missing (Mono on
-' Linux). It carries out the commands that Form1's scripts use: cd (/d), del and echo TEXT >> FILE.
-' Other lines (blank, rem) are passed over. The current folder starts at the working folder.
+' Linux). It carries out the commands that Form1's scripts use: cd (/d), md, del and
+' echo TEXT >> FILE. Other lines (blank, rem) are passed over. The current folder starts at the
+' working folder.
 Module BatchShell
 
     Public Function Shell(ByVal PathName As String, ByVal Style As AppWinStyle) As Integer
@@ -11,6 +12,8 @@ Module BatchShell
                 ' There are no drives here, so /d changes nothing.
                 Dim Target As String = IO.Path.Combine(Folder, Line.Substring(If(Line.StartsWith("cd /d "), 6, 3)).Replace(Chr(34), "").Trim())
                 If IO.Directory.Exists(Target) Then Folder = Target
+            ElseIf Line.StartsWith("md ") Then
+                IO.Directory.CreateDirectory(IO.Path.Combine(Folder, Line.Substring(3).Trim()))
             ElseIf Line.StartsWith("del ") Then
                 IO.File.Delete(IO.Path.Combine(Folder, Line.Substring(4).Trim()))
             ElseIf Line.StartsWith("echo ") AndAlso Line.Contains(">>") Then

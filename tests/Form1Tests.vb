@@ -49,7 +49,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub MakeWithNoFolderWorksInTemp()
         Form.Button2.PerformClick()
-        Assert.StartsWith("cd /d c:\temp" & vbCrLf & "cd AI" & vbCrLf, Form.TextBox2.Text)
+        Assert.StartsWith("cd /d c:\temp" & vbCrLf & "md AI" & vbCrLf & "cd AI" & vbCrLf, Form.TextBox2.Text)
     End Sub
 
     <Theory>
