@@ -17,7 +17,7 @@ Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' The slider counts the player too, so 32 on the slider writes 31 bots.
-        Dim tmp1 As Object = TrackBar1.Value - 1
+        Dim tmp1 As Object = Math.Max(TrackBar1.Value - 1, 0)
         Dim tmp2 As Object = TrackBar2.Value
         Dim AmountBots As Object
         ' Str puts a leading space before non-negative numbers, so Trim is needed. A skill of 70
