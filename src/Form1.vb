@@ -12,20 +12,18 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.ProgramFiles
         FolderBrowserDialog1.ShowDialog()
-        TextBox1.Text = FolderBrowserDialog1.SelectedPath.ToString
+        TextBox1.Text = FolderBrowserDialog1.SelectedPath
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' The slider counts the player too, so 32 on the slider writes 31 bots.
-        Dim tmp1 As Object = Math.Max(TrackBar1.Value - 1, 0)
-        Dim tmp2 As Object = TrackBar2.Value
         Dim AmountBots As Object
         ' Str puts a leading space before non-negative numbers, so Trim is needed. A skill of 70
         ' gives "0.70".
-        Dim BotsSkill As Object = Trim("0." + Trim(Str(tmp2)))
+        Dim BotsSkill As Object = Trim("0." + Trim(Str(TrackBar2.Value)))
         ' Values below 10 need an extra zero, so 5 gives "0.05" and not "0.5".
-        If TrackBar2.Value < 10 Then BotsSkill = Trim("0.0" + Trim(Str(tmp2)))
-        AmountBots = Trim(Str(tmp1))
+        If TrackBar2.Value < 10 Then BotsSkill = Trim("0.0" + Trim(Str(TrackBar2.Value)))
+        ' The slider counts the player too, so 32 on the slider writes 31 bots.
+        AmountBots = Trim(Str(Math.Max(TrackBar1.Value - 1, 0)))
         ' At 100 the prefix gives "0.100", so that case is rewritten as "1.0".
         If BotsSkill = "0.100" Then BotsSkill = "1.0"
         TextBox2.Text = "cd /d " + Chr(34) + TextBox1.Text + Chr(34) + Chr(13) + Chr(10)
