@@ -26,30 +26,30 @@ Public Class Form1
         AmountBots = Trim(Str(Math.Max(TrackBar1.Value - 1, 0)))
         ' At 100 the prefix gives "0.100", so that case is rewritten as "1.0".
         If BotsSkill = "0.100" Then BotsSkill = "1.0"
-        TextBox2.Text = "cd /d " + Chr(34) + TextBox1.Text + Chr(34) + Chr(13) + Chr(10)
+        TextBox2.Text = "cd /d " + Chr(34) + TextBox1.Text + Chr(34) + vbCrLf
         ' With no folder chosen, the script works in c:\temp\AI.
-        If TextBox1.Text = "" Then TextBox2.Text = "cd /d c:\temp" + Chr(13) + Chr(10) + "md AI" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "cd AI" + Chr(13) + Chr(10)
+        If TextBox1.Text = "" Then TextBox2.Text = "cd /d c:\temp" + vbCrLf + "md AI" + vbCrLf
+        TextBox2.Text = TextBox2.Text + "cd AI" + vbCrLf
 
         ' Every later line appends with >>, so the old file is removed first and the settings are
         ' not added twice.
-        TextBox2.Text = TextBox2.Text + "del AIDefault.ai" + Chr(13) + Chr(10)
+        TextBox2.Text = TextBox2.Text + "del AIDefault.ai" + vbCrLf
 
-        TextBox2.Text = TextBox2.Text + "echo aiSettings.setNSides 2 >> AIDefault.ai" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "echo aiSettings.setAutoSpawnBots 1 >> AIDefault.ai" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "echo aiSettings.overrideMenuSettings 1 >> AIDefault.ai" + Chr(13) + Chr(10)
+        TextBox2.Text = TextBox2.Text + "echo aiSettings.setNSides 2 >> AIDefault.ai" + vbCrLf
+        TextBox2.Text = TextBox2.Text + "echo aiSettings.setAutoSpawnBots 1 >> AIDefault.ai" + vbCrLf
+        TextBox2.Text = TextBox2.Text + vbCrLf
+        TextBox2.Text = TextBox2.Text + "echo aiSettings.overrideMenuSettings 1 >> AIDefault.ai" + vbCrLf
         TextBox2.Text = TextBox2.Text + "echo aiSettings.setMaxNBots " + AmountBots + " >> AIDefault.ai" + vbCrLf
-        TextBox2.Text = TextBox2.Text + "echo aiSettings.maxBotsIncludeHumans 0 >> AIDefault.ai" + Chr(13) + Chr(10)
+        TextBox2.Text = TextBox2.Text + "echo aiSettings.maxBotsIncludeHumans 0 >> AIDefault.ai" + vbCrLf
         TextBox2.Text = TextBox2.Text + "echo aiSettings.setBotSkill " + BotsSkill + " >> AIDefault.ai" + vbCrLf
-        TextBox2.Text = TextBox2.Text + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "echo run BotNames.ai >> AIDefault.ai" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "echo aiSettings.setInformationGridDimension 32 >> AIDefault.ai" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "echo run AIPathFinding.ai >> AIDefault.ai" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + "echo rem EOF >> AIDefault.ai" + Chr(13) + Chr(10)
-        TextBox2.Text = TextBox2.Text + Chr(13) + Chr(10)
+        TextBox2.Text = TextBox2.Text + vbCrLf
+        TextBox2.Text = TextBox2.Text + "echo run BotNames.ai >> AIDefault.ai" + vbCrLf
+        TextBox2.Text = TextBox2.Text + vbCrLf
+        TextBox2.Text = TextBox2.Text + "echo aiSettings.setInformationGridDimension 32 >> AIDefault.ai" + vbCrLf
+        TextBox2.Text = TextBox2.Text + "echo run AIPathFinding.ai >> AIDefault.ai" + vbCrLf
+        TextBox2.Text = TextBox2.Text + vbCrLf
+        TextBox2.Text = TextBox2.Text + "echo rem EOF >> AIDefault.ai" + vbCrLf
+        TextBox2.Text = TextBox2.Text + vbCrLf
 
     End Sub
 
